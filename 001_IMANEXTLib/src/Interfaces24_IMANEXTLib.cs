@@ -2,7 +2,7 @@
  * Declares a generic dialog event interface and one ComVisible(false) delegate per member. COM
  * finds the interface by its GUID and calls its four members through IDispatch by dispatch ID.
  * Every member receives the dialog's object marshalled as IDispatch, and OnChange also receives an
- * IManage.AttributeID value. It has the same member set as the new-version interface, under a
+ * Com.Interwoven.WorkSite.iManage.imProfileAttributeID value. It has the same member set as the new-version interface, under a
  * different GUID.
  */
 namespace IMANEXTLib
@@ -43,13 +43,13 @@ namespace IMANEXTLib
             [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pMyInterface);
 
         /// <summary>
-        /// Dispatch ID 4, the only member here taking a second argument, an IManage.AttributeID
+        /// Dispatch ID 4, the only member here taking a second argument, an Com.Interwoven.WorkSite.iManage.imProfileAttributeID
         /// value after the dialog object.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(4)]
         void OnChange(
             [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pMyInterface, 
-            IManage.AttributeID field);
+            Com.Interwoven.WorkSite.iManage.imProfileAttributeID field);
     }
 
     /// <summary>
@@ -69,10 +69,10 @@ namespace IMANEXTLib
         [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pMyInterface);
 
     /// <summary>
-    /// Mirrors OnChange, so handlers also receive the IManage.AttributeID argument.
+    /// Mirrors OnChange, so handlers also receive the Com.Interwoven.WorkSite.iManage.imProfileAttributeID argument.
     /// </summary>
     [System.Runtime.InteropServices.ComVisible(false)]
     public delegate void _IDialogEvents_OnChangeEventHandler(
         [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pMyInterface, 
-        IManage.AttributeID field);
+        Com.Interwoven.WorkSite.iManage.imProfileAttributeID field);
 }

@@ -2,7 +2,7 @@
  * Declares the event interface for an edit-profile dialog and one ComVisible(false) delegate per
  * member. COM finds the interface by its GUID and calls its four members through IDispatch by
  * dispatch ID. Every member receives the dialog's object marshalled as IDispatch. OnChange adds an
- * IManage.AttributeID value. Unlike the new-profile interface, it has no PostOnInitDialog.
+ * Com.Interwoven.WorkSite.iManage.imProfileAttributeID value. Unlike the new-profile interface, it has no PostOnInitDialog.
  */
 namespace IMANEXTLib
 {
@@ -44,12 +44,12 @@ namespace IMANEXTLib
 
         /// <summary>
         /// Dispatch ID 4, the highest here. Besides the dialog object, it receives an
-        /// IManage.AttributeID value.
+        /// Com.Interwoven.WorkSite.iManage.imProfileAttributeID value.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(4)]
         void OnChange(
             [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pMyInterface, 
-            IManage.AttributeID field);
+            Com.Interwoven.WorkSite.iManage.imProfileAttributeID field);
     }
 
     /// <summary>
@@ -69,10 +69,10 @@ namespace IMANEXTLib
         [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pMyInterface);
 
     /// <summary>
-    /// Mirrors OnChange, so a handler gets the same IManage.AttributeID argument.
+    /// Mirrors OnChange, so a handler gets the same Com.Interwoven.WorkSite.iManage.imProfileAttributeID argument.
     /// </summary>
     [System.Runtime.InteropServices.ComVisible(false)]
     public delegate void _IEditProfileDlgEvents_OnChangeEventHandler(
         [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pMyInterface, 
-        IManage.AttributeID field);
+        Com.Interwoven.WorkSite.iManage.imProfileAttributeID field);
 }

@@ -3,7 +3,7 @@
  * Each delegate has the same parameters as its member, for managed handlers. COM finds the
  * interface by its GUID and calls its five members through IDispatch, by dispatch ID. Every member
  * receives the dialog's object, marshalled as IDispatch. OnChange also receives an
- * IManage.AttributeID value.
+ * Com.Interwoven.WorkSite.iManage.imProfileAttributeID value.
  */
 namespace IMANEXTLib
 {
@@ -46,13 +46,13 @@ namespace IMANEXTLib
             [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pMyInterface);
 
         /// <summary>
-        /// Dispatch ID 4, and the only member here with a second argument: an IManage.AttributeID
+        /// Dispatch ID 4, and the only member here with a second argument: an Com.Interwoven.WorkSite.iManage.imProfileAttributeID
         /// value passed after the dialog object.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(4)]
         void OnChange(
             [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pMyInterface, 
-            IManage.AttributeID field);
+            Com.Interwoven.WorkSite.iManage.imProfileAttributeID field);
 
         /// <summary>
         /// Dispatch ID 5. No other event interface in this namespace declares a member with this
@@ -80,13 +80,13 @@ namespace IMANEXTLib
         [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pMyInterface);
 
     /// <summary>
-    /// Mirrors OnChange, so a handler gets the same IManage.AttributeID argument after the dialog
+    /// Mirrors OnChange, so a handler gets the same Com.Interwoven.WorkSite.iManage.imProfileAttributeID argument after the dialog
     /// object.
     /// </summary>
     [System.Runtime.InteropServices.ComVisible(false)]
     public delegate void _INewProfileDlgEvents_OnChangeEventHandler(
         [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pMyInterface, 
-        IManage.AttributeID field);
+        Com.Interwoven.WorkSite.iManage.imProfileAttributeID field);
 
     /// <summary>
     /// Mirrors PostOnInitDialog. Its parameter list must stay the same as the interface member's.

@@ -2,7 +2,7 @@
  * Declares the event interface for a new-version dialog and a matching ComVisible(false) delegate
  * for each member. COM locates the interface by its GUID and calls the four members through
  * IDispatch by dispatch ID. Each member receives the dialog's object marshalled as IDispatch, and
- * OnChange adds an IManage.AttributeID value.
+ * OnChange adds an Com.Interwoven.WorkSite.iManage.imProfileAttributeID value.
  */
 namespace IMANEXTLib
 {
@@ -45,12 +45,12 @@ namespace IMANEXTLib
 
         /// <summary>
         /// Dispatch ID 4, the highest in this interface. Besides the dialog object, it receives an
-        /// IManage.AttributeID value.
+        /// Com.Interwoven.WorkSite.iManage.imProfileAttributeID value.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(4)]
         void OnChange(
             [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pMyInterface, 
-            IManage.AttributeID field);
+            Com.Interwoven.WorkSite.iManage.imProfileAttributeID field);
     }
 
     /// <summary>
@@ -70,10 +70,10 @@ namespace IMANEXTLib
         [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pMyInterface);
 
     /// <summary>
-    /// Matches OnChange, so handlers also receive the IManage.AttributeID argument.
+    /// Matches OnChange, so handlers also receive the Com.Interwoven.WorkSite.iManage.imProfileAttributeID argument.
     /// </summary>
     [System.Runtime.InteropServices.ComVisible(false)]
     public delegate void _INewVersionDlgEvents_OnChangeEventHandler(
         [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pMyInterface, 
-        IManage.AttributeID field);
+        Com.Interwoven.WorkSite.iManage.imProfileAttributeID field);
 }

@@ -239,7 +239,7 @@ namespace IMANEXTLib
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[DispId(5)]
 		[return: MarshalAs(UnmanagedType.Struct)]
-		public virtual extern object GetAttributeByID([In()]IManage.AttributeID AttributeNumber);
+		public virtual extern object GetAttributeByID([In()]Com.Interwoven.WorkSite.iManage.imProfileAttributeID AttributeNumber);
 		/// <summary>
 		/// newVal is marshaled as a VARIANT, so the boxed .NET value is converted according to its
 		/// runtime type. The field is chosen by the same AttributeID enum that GetAttributeByID
@@ -247,7 +247,7 @@ namespace IMANEXTLib
 		/// </summary>
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[DispId(8)]
-		public virtual extern void SetAttributeValueByID([In()]IManage.AttributeID field, [In(), MarshalAs(UnmanagedType.Struct)] object newVal, [In()] bool flag);
+		public virtual extern void SetAttributeValueByID([In()]Com.Interwoven.WorkSite.iManage.imProfileAttributeID field, [In(), MarshalAs(UnmanagedType.Struct)] object newVal, [In()] bool flag);
 		/// <summary>
 		/// Unlike GetAttributeByID, this returns a BSTR converted to a managed string, so callers
 		/// get text without unpacking a VARIANT.
@@ -255,7 +255,7 @@ namespace IMANEXTLib
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[DispId(11)]
 		[return: MarshalAs(UnmanagedType.BStr)]
-		public virtual extern string GetAttributeTextByID([In()]IManage.AttributeID field);
+		public virtual extern string GetAttributeTextByID([In()]Com.Interwoven.WorkSite.iManage.imProfileAttributeID field);
 	}
 	
 	/// <summary>
@@ -419,14 +419,14 @@ namespace IMANEXTLib
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[DispId(1)]
 		[return: MarshalAs(UnmanagedType.Struct)]
-		public virtual extern object GetAttributeByID([In()]IManage.imProfileAttributeID id);
+		public virtual extern object GetAttributeByID([In()]Com.Interwoven.WorkSite.iManage.imProfileAttributeID id);
 		/// <summary>
 		/// Mirrors EditProfileDlgClass.SetAttributeValueByID with the value marshaled as a VARIANT,
 		/// but under DispId 2 instead of 8.
 		/// </summary>
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[DispId(2)]
-		public virtual extern void SetAttributeValueByID([In()]IManage.imProfileAttributeID id, [In(), MarshalAs(UnmanagedType.Struct)] object newVal, [In()] bool flag);
+		public virtual extern void SetAttributeValueByID([In()]Com.Interwoven.WorkSite.iManage.imProfileAttributeID id, [In(), MarshalAs(UnmanagedType.Struct)] object newVal, [In()] bool flag);
 	}
 	
 	/// <summary>

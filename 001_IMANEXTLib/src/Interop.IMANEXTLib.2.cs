@@ -369,7 +369,7 @@ namespace IMANEXTLib
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(5)]
         [return: MarshalAs(UnmanagedType.Struct)]
-        public virtual extern object GetAttributeByID([In] IManage.AttributeID field);
+        public virtual extern object GetAttributeByID([In] Com.Interwoven.WorkSite.iManage.imProfileAttributeID field);
 
         /// <summary>
         /// newVal is marshalled as a VARIANT, so the boxed value should match the COM type the
@@ -378,7 +378,7 @@ namespace IMANEXTLib
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(6)]
         public virtual extern void SetAttributeValueByID(
-            [In] IManage.AttributeID field,
+            [In] Com.Interwoven.WorkSite.iManage.imProfileAttributeID field,
             [In, MarshalAs(UnmanagedType.Struct)] object newVal,
             [In] bool flag);
 
@@ -389,7 +389,7 @@ namespace IMANEXTLib
         [MethodImpl(MethodImplOptions.InternalCall)]
         [return: MarshalAs(UnmanagedType.BStr)]
         [DispId(14)]
-        public virtual extern string GetAttributeTextByID([In] IManage.AttributeID field);
+        public virtual extern string GetAttributeTextByID([In] Com.Interwoven.WorkSite.iManage.imProfileAttributeID field);
     }
 }
 
@@ -450,12 +450,12 @@ namespace IMANEXTLib
         [MethodImpl(MethodImplOptions.InternalCall)]
         [return: MarshalAs(UnmanagedType.Struct)]
         [DispId(5)]
-        public virtual extern object GetAttributeByID([In] IManage.AttributeID field);
+        public virtual extern object GetAttributeByID([In] Com.Interwoven.WorkSite.iManage.imProfileAttributeID field);
 
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(6)]
         public virtual extern void SetAttributeValueByID(
-            [In] IManage.AttributeID field,
+            [In] Com.Interwoven.WorkSite.iManage.imProfileAttributeID field,
             [In, MarshalAs(UnmanagedType.Struct)] object newVal,
             [In] bool flag);
 
@@ -465,7 +465,7 @@ namespace IMANEXTLib
         [MethodImpl(MethodImplOptions.InternalCall)]
         [return: MarshalAs(UnmanagedType.BStr)]
         [DispId(11)]
-        public virtual extern string GetAttributeTextByID([In] IManage.AttributeID field);
+        public virtual extern string GetAttributeTextByID([In] Com.Interwoven.WorkSite.iManage.imProfileAttributeID field);
     }
 }
 

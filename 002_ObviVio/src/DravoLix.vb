@@ -33,15 +33,33 @@ Module DravoLix
     Public fmetadata As System.IO.StreamWriter
 
 
-    Public Sub ShowContextItems(ByVal mContext As Com.Interwoven.Worksite.iManExt.ContextItems)
+    Public Sub ShowContextItems(ByVal mContext As IMANEXTLib.ContextItems)
 
         Dim sItems As String = ""
 
-        For Each rContext As Com.Interwoven.Worksite.iManExt.ContextItem In mContext
+        For Each rContext As IMANEXTLib.ContextItem In mContext
             sItems = sItems + rContext.Name + "| "
         Next
 
     End Sub
+
+#Region "Licence"
+    ''' <summary>
+    ''' Run when a command starts. No rule in the add-in accepts the licence key stored at install
+    ''' (LicenseKey), so every key is refused and the trial holds: frmTrial is shown and the session
+    ''' lists at most 10 documents a folder, while intMax keeps its value.
+    ''' </summary>
+    Public Sub CheckLicence()
+        bolTrial = True
+        If bolTrial = True Then
+            iSession.MaxRowsForSearch = 10
+            Dim oTrial As New frmTrial
+            oTrial.ShowDialog()
+        Else
+            iSession.MaxRowsForSearch = intMax
+        End If
+    End Sub
+#End Region
 
 #Region "Write to Log file"
     ''' <summary>

@@ -42,7 +42,7 @@ Public Class frmCSV
             oExport.bolCSVHeader = chkHeaderRow.Checked
 
             'Set whether we should extract metadata or not depending on the saved setting
-            If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\TorneFen\ObviVio\", "MetadataChecked", "0").ToString = "1" Then
+            If CStr(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\TorneFen\ObviVio\", "MetadataChecked", "0")) = "1" Then
                 'Check it
                 oExport.chkMetadata.Checked = True
             Else

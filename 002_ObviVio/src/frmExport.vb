@@ -1045,8 +1045,8 @@ Friend Class frmExport
 				
 				' A content count exactly equal to DravoLix.intMax is treated as a listing cut off
 				' at the search row limit. The folder is then exported by document-number ranges
-				' instead of from Contents.
-				If iFldr.Contents.Count = DravoLix.intMax Then
+				' instead of from Contents, except in a trial, whose cap of 10 stays.
+				If iFldr.Contents.Count = DravoLix.intMax And DravoLix.bolTrial = False Then
 					ExtraDocsExport(iFldr, strFullPath)
 				Else
 					

@@ -48,20 +48,20 @@ Friend Class frmMetadata
 				Next 
 			End With 
 			
-			My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\IXRIRIX Logic\ObviVio\", "Metadata", sFields)
+			My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\TorneFen\ObviVio\", "Metadata", sFields)
 			' The "Tab" choice is stored as that word, not as a tab character.
-			My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\IXRIRIX Logic\ObviVio\", "Delimiter", cboDelimiter.Text)
+			My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\TorneFen\ObviVio\", "Delimiter", cboDelimiter.Text)
 			
 	        If chkQuotes.Checked Then
-	            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\IXRIRIX Logic\ObviVio\", "Quotes", "Y")
+	            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\TorneFen\ObviVio\", "Quotes", "Y")
 	        Else
-	            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\IXRIRIX Logic\ObviVio\", "Quotes", "N")
+	            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\TorneFen\ObviVio\", "Quotes", "N")
 	        End If
 
 	        If chkHeaders.Checked Then
-	            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\IXRIRIX Logic\ObviVio\", "Header", "Y")
+	            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\TorneFen\ObviVio\", "Header", "Y")
 	        Else
-	            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\IXRIRIX Logic\ObviVio\", "Header", "N")
+	            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\TorneFen\ObviVio\", "Header", "N")
 	        End If
 		Catch ex As Exception
 		End Try
@@ -73,7 +73,7 @@ Friend Class frmMetadata
 		Dim i As Short
 		
 		lvSelected.Items.Clear()
-		sCaption = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\IXRIRIX Logic\ObviVio\", "Metadata", "")
+		sCaption = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\TorneFen\ObviVio\", "Metadata", "")
 		If sCaption <> "" Then
 			' Each stored ID becomes one row, with the caption first and the ID in the hidden
 			' second column, the same layout GetCaptions builds.
@@ -84,9 +84,9 @@ Friend Class frmMetadata
 			Next 
 		End If
 		
-		cboDelimiter.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\IXRIRIX Logic\ObviVio\", "Delimiter", ",")
+		cboDelimiter.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\TorneFen\ObviVio\", "Delimiter", ",")
 		
-		sCaption = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\IXRIRIX Logic\ObviVio\", "Quotes", "N")
+		sCaption = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\TorneFen\ObviVio\", "Quotes", "N")
 		' Option Compare Text makes this case-insensitive, so "y" also checks the box. Any other
 		' value leaves it unchecked.
 		If sCaption = "Y" Then
@@ -95,7 +95,7 @@ Friend Class frmMetadata
 			chkQuotes.Checked = False
 		End If
 		
-		sCaption = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\IXRIRIX Logic\ObviVio\", "Header", "N")
+		sCaption = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\TorneFen\ObviVio\", "Header", "N")
 		If sCaption = "Y" Then
 			chkHeaders.Checked = True
 		Else

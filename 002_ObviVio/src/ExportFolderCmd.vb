@@ -1,0 +1,34 @@
+''' <summary>
+''' The host's menu command for a workspace, tab, folder, search folder or My Matters folder
+''' (created by ProgId from the menu lists that Installer1 writes). It opens frmExport on the
+''' selected folder.
+''' </summary>
+<System.Runtime.InteropServices.ComVisible(True), System.Runtime.InteropServices.ProgId("ObviVio.ExportFolderCmd")>
+Public Class ExportFolderCmd
+	Implements IMANEXTLib.ICommand
+
+	''' <summary>
+	''' The host hands in the selected folder and its session.
+	''' </summary>
+	Public Sub Initialize(ByVal Context As IMANEXTLib.ContextItems) Implements IMANEXTLib.ICommand.Initialize
+		DravoLix.iFolder = Context.Item("SelectedFolder")
+		DravoLix.iSession = Context.Item("Session")
+	End Sub
+
+	''' <summary>
+	''' Nothing has to be prepared before the command runs.
+	''' </summary>
+	Public Sub Update() Implements IMANEXTLib.ICommand.Update
+	End Sub
+
+	Public Sub Execute() Implements IMANEXTLib.ICommand.Execute
+		Dim oExport As frmExport
+		DravoLix.CheckLicence()
+		oExport = New frmExport
+		oExport.lblFolderName.Text = DravoLix.iFolder.Name
+		' The metadata choice is restored per user, as frmCSV does.
+		oExport.chkMetadata.Checked = (CStr(My.Computer.Registry.GetValue(DravoLix.SOFTWARE_REG_ENTRY_USER, "MetadataChecked", "0")) = "1")
+		oExport.ShowDialog()
+		oExport.Close()
+	End Sub
+End Class

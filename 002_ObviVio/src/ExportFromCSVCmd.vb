@@ -1,0 +1,28 @@
+''' <summary>
+''' The host's menu command that exports the workspaces listed in a CSV file: frmCSV collects the
+''' file and opens frmExport in CSV mode.
+''' </summary>
+<System.Runtime.InteropServices.ComVisible(True), System.Runtime.InteropServices.ProgId("ObviVio.ExportFromCSVCmd")>
+Public Class ExportFromCSVCmd
+	Implements IMANEXTLib.ICommand
+
+	''' <summary>
+	''' The host hands in the session; the workspaces are searched in all of its databases.
+	''' </summary>
+	Public Sub Initialize(ByVal Context As IMANEXTLib.ContextItems) Implements IMANEXTLib.ICommand.Initialize
+		DravoLix.iSession = Context.Item("Session")
+	End Sub
+
+	''' <summary>
+	''' Nothing has to be prepared before the command runs.
+	''' </summary>
+	Public Sub Update() Implements IMANEXTLib.ICommand.Update
+	End Sub
+
+	Public Sub Execute() Implements IMANEXTLib.ICommand.Execute
+		Dim oCSV As frmCSV
+		DravoLix.CheckLicence()
+		oCSV = New frmCSV
+		oCSV.ShowDialog()
+	End Sub
+End Class

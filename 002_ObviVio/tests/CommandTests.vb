@@ -1,0 +1,80 @@
+''' <summary>
+''' The two menu commands, run as the host runs them, always as a trial.
+''' </summary>
+<Collection("Forms")>
+Public Class CommandTests
+
+	<Fact>
+	Public Sub FolderExportWritesTheWorkspaceWithItsFoldersReportTimesAndHistory()
+		Dim session = Host.OpenSession()
+		Using h As New Host
+			h.OnExport = Sub(f)
+				f.chkDocs.Checked = True
+				f.chkMail.Checked = True
+				f.chkAttachments.Checked = False
+				f.chkReport.Checked = True
+				f.chkSkipEmptyFolders.Checked = True
+				f.chkMetadata.Checked = False
+			End Sub
+			h.Run("ObviVio.ExportFolderCmd", session, "Acme - Contract Review")
+
+			Assert.Contains("frmTrial: Trial version of ObviVio", h.Shown)
+			Assert.Equal({"Acme - Contract Review/Documents/Correspondence/Annual return (5-1).pdf",
+				"Acme - Contract Review/Documents/Correspondence/Drafts/Draft contract (4-1).docx",
+				"Acme - Contract Review/Documents/Correspondence/Email with notes (2-1).msg",
+				"Acme - Contract Review/Documents/Correspondence/Engagement letter (1-1).docx",
+				"Acme - Contract Review/Documents/Correspondence/Forwarded thread (3-1).msg",
+				"Acme - Contract Review/Filings/Annual return (5-1).pdf",
+				"ExportLog.txt"}, h.Files())
+			' The empty folder is skipped; the folder shortcut inside a folder is passed over.
+			Assert.False(Directory.Exists(Path.Combine(h.ExportDir, "Acme - Contract Review", "Documents", "Empty")))
+			Dim letter = Path.Combine(h.ExportDir, "Acme - Contract Review", "Documents", "Correspondence", "Engagement letter (1-1).docx")
+			Assert.Equal("Engagement letter text" & vbLf, File.ReadAllText(letter))
+			Assert.Equal(New Date(2026, 10, 2, 14, 20, 0), File.GetLastWriteTime(letter))
+			' An email takes its times from Custom22.
+			Assert.Equal(New Date(2026, 10, 5, 8, 30, 0), File.GetLastWriteTime(Path.Combine(h.ExportDir, "Acme - Contract Review", "Documents", "Correspondence", "Email with notes (2-1).msg")))
+			Dim log = File.ReadAllText(Path.Combine(h.ExportDir, "ExportLog.txt"))
+			Assert.Contains("Export complete: 6 successful, 0 unsuccessful", log)
+			Dim doc As Com.Interwoven.WorkSite.iManage.IManDocument = session.FindFolder("Drafts").Contents.Cast(Of Object)().First()
+			Assert.Equal("ZalviLio", doc.HistoryList.Single().Application)
+			Assert.EndsWith("Draft contract (4-1).docx", doc.HistoryList.Single().Comments)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub MyMattersExportResolvesShortcutsAndTheTrialCapsEachFolderAtTen()
+		DravoLix.intMax = 9999
+		Using h As New Host
+			h.OnExport = Sub(f) f.chkDocs.Checked = True
+			h.Run("ObviVio.ExportFolderCmd", Host.OpenSession(), "My Matters")
+
+			Dim files = h.Files()
+			Assert.Equal(10, files.Where(Function(f) f.StartsWith("Beta - Lease/Schedules/")).Count())
+			Assert.Contains("Archive/Drafts/Draft contract (4-1).docx", files)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub CSVExportFindsTheListedWorkspaceInEveryDatabaseAndReportsTheUnknownOne()
+		Using h As New Host
+			Dim csv = Path.Combine(h.ExportDir, "list.csv")
+			File.WriteAllLines(csv, {"client;matter", "GAMMA;0003", "NOPE;9999"})
+			h.OnCSV = Sub(f)
+				f.txtSeletedFile.Text = csv
+				f.txtDelimiter.Text = ";"
+				f.txtFieldMap.Text = "custom1;custom2"
+				f.chkHeaderRow.Checked = True
+			End Sub
+			h.OnExport = Sub(f)
+				f.chkDocs.Checked = True
+				f.chkReport.Checked = True
+			End Sub
+			h.Run("ObviVio.ExportFromCSVCmd", Host.OpenSession())
+
+			Assert.Contains("Gamma - Merger/Main/Merger agreement (1-1).docx", h.Files())
+			Dim log = File.ReadAllText(Path.Combine(h.ExportDir, "ExportLog.txt"))
+			Assert.Contains("WARNING: No workspace found for NOPE;9999", log)
+			Assert.Equal(2, h.Files().Where(Function(f) f <> "list.csv").Count())
+		End Using
+	End Sub
+End Class

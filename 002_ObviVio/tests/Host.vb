@@ -1,0 +1,72 @@
+''' <summary>
+''' Test helpers: opens the sample session, runs a command as the host example does, and answers
+''' the dialogs that it shows (trial notice, CSV form, export form, message boxes).
+''' </summary>
+Friend Class Host
+	Implements IDisposable
+
+	Public Shared ReadOnly DataFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sample.xml")
+	Private WithEvents tmr As New Timer
+	Private ReadOnly seen As New List(Of Form)
+	Public OnExport As Action(Of frmExport)
+	Public OnCSV As Action(Of frmCSV)
+	Public Shown As New List(Of String)
+	Public ExportDir As String
+
+	Public Sub New()
+		ExportDir = Path.Combine(Path.GetTempPath(), "obvivio-" & Guid.NewGuid().ToString("N"))
+		Directory.CreateDirectory(ExportDir)
+		tmr.Interval = 20
+		tmr.Start()
+	End Sub
+
+	Public Shared Function OpenSession() As Com.Interwoven.WorkSite.iManage.IManSession
+		Return New Com.Interwoven.WorkSite.iManage.ManDMS().CreateSession(DataFile)
+	End Function
+
+	''' <summary>Creates the command by its ProgId and runs it, as the host example does.</summary>
+	Public Sub Run(ByVal progId As String, ByVal session As Com.Interwoven.WorkSite.iManage.IManSession, Optional ByVal folderName As String = Nothing)
+		Dim context As New IMANEXTLib.ContextItems
+		context.Add("Session", session)
+		If folderName IsNot Nothing Then context.Add("SelectedFolder", session.FindFolder(folderName))
+		Dim command As IMANEXTLib.ICommand = CreateObject(progId)
+		command.Initialize(context)
+		command.Update()
+		command.Execute()
+	End Sub
+
+	''' <summary>Files under the export directory, relative, with forward slashes.</summary>
+	Public Function Files() As List(Of String)
+		Return Directory.GetFiles(ExportDir, "*", SearchOption.AllDirectories).Select(Function(f) f.Substring(ExportDir.Length + 1).Replace("\", "/")).OrderBy(Function(f) f).ToList()
+	End Function
+
+	Private Sub tmr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmr.Tick
+		For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+			If seen.Contains(f) OrElse Not f.Visible Then Continue For
+			seen.Add(f)
+			Shown.Add(f.GetType().Name & ": " & f.Text)
+			If TypeOf f Is frmTrial Then
+				f.Close()
+			ElseIf TypeOf f Is frmCSV Then
+				OnCSV(f)
+				CType(f, frmCSV).btnNext.PerformClick()
+			ElseIf TypeOf f Is frmExport Then
+				Dim export As frmExport = f
+				export.txtExportDir.Text = ExportDir
+				If OnExport IsNot Nothing Then OnExport(export)
+				export.btnOK.PerformClick()
+			Else
+				' A message box: Yes where it asks, else its only button.
+				Dim buttons = f.Controls.OfType(Of Button)().ToList()
+				Dim answer = buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+				If answer Is Nothing Then answer = buttons.FirstOrDefault()
+				If answer Is Nothing Then f.Close() Else answer.PerformClick()
+			End If
+		Next
+	End Sub
+
+	Public Sub Dispose() Implements IDisposable.Dispose
+		tmr.Stop()
+		Directory.Delete(ExportDir, True)
+	End Sub
+End Class

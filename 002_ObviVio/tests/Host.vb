@@ -42,6 +42,8 @@ Friend Class Host
 
 	Private Sub tmr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmr.Tick
 		For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+			' Under Mono the CSV form's own Me.Close does not end its dialog once the export form ends; a result does.
+			If TypeOf f Is frmCSV AndAlso seen.Contains(f) AndAlso seen.OfType(Of frmExport).Any(Function(x) x.IsDisposed) Then f.DialogResult = DialogResult.Cancel
 			If seen.Contains(f) OrElse Not f.Visible Then Continue For
 			seen.Add(f)
 			Shown.Add(f.GetType().Name & ": " & f.Text)
@@ -49,18 +51,17 @@ Friend Class Host
 				f.Close()
 			ElseIf TypeOf f Is frmCSV Then
 				OnCSV(f)
-				CType(f, frmCSV).btnNext.PerformClick()
+				f.BeginInvoke(New MethodInvoker(AddressOf CType(f, frmCSV).btnNext.PerformClick))
 			ElseIf TypeOf f Is frmExport Then
 				Dim export As frmExport = f
 				export.txtExportDir.Text = ExportDir
 				If OnExport IsNot Nothing Then OnExport(export)
-				export.btnOK.PerformClick()
+				' Posted, so that this tick ends and the timer answers the dialogs that the export shows.
+				export.BeginInvoke(New MethodInvoker(AddressOf export.btnOK.PerformClick))
 			Else
-				' A message box: Yes where it asks, else its only button.
-				Dim buttons = f.Controls.OfType(Of Button)().ToList()
-				Dim answer = buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
-				If answer Is Nothing Then answer = buttons.FirstOrDefault()
-				If answer Is Nothing Then f.Close() Else answer.PerformClick()
+				' A message box: Yes where it asks, else OK.
+				Dim asks = f.Controls.OfType(Of Button)().Any(Function(b) b.Text.Replace("&", "") = "Yes")
+				f.DialogResult = If(asks, DialogResult.Yes, DialogResult.OK)
 			End If
 		Next
 	End Sub

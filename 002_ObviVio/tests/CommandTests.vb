@@ -77,4 +77,22 @@ Public Class CommandTests
 			Assert.Equal(2, h.Files().Where(Function(f) f <> "list.csv").Count())
 		End Using
 	End Sub
+
+	<Fact>
+	Public Sub AttachmentsAreExportedFromNestedMessagesToo()
+		Using h As New Host
+			h.OnExport = Sub(f)
+				f.chkDocs.Checked = False
+				f.chkMail.Checked = True
+				f.chkAttachments.Checked = True
+			End Sub
+			h.Run("ObviVio.ExportFolderCmd", Host.OpenSession(), "Correspondence")
+
+			Dim dir = Path.Combine(h.ExportDir, "Correspondence")
+			Assert.Contains("Subject: Forwarded thread", File.ReadAllText(Path.Combine(dir, "Forwarded thread (3-1).msg")))
+			Assert.Contains("Subject: Original message", File.ReadAllText(Path.Combine(dir, "Forwarded thread (3-1)_Original message.msg")))
+			Assert.Equal("Draft terms.", File.ReadAllText(Path.Combine(dir, "Forwarded thread (3-1)_draft.txt")).Trim())
+			Assert.Equal("Notes of the meeting.", File.ReadAllText(Path.Combine(dir, "Email with notes (2-1)_notes.txt")))
+		End Using
+	End Sub
 End Class

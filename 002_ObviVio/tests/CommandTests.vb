@@ -95,4 +95,28 @@ Public Class CommandTests
 			Assert.Equal("Notes of the meeting.", File.ReadAllText(Path.Combine(dir, "Email with notes (2-1)_notes.txt")))
 		End Using
 	End Sub
+
+	<Fact>
+	Public Sub MetadataFieldsChosenInTheirDialogHeadTheMetadataFile()
+		Dim session = Host.OpenSession()
+		Using h As New Host
+			DravoLix.iFolder = session.FindFolder("Drafts")
+			Dim m As New frmMetadata
+			m.Show()
+			m.lvSelected.Items.Add("Filename").SubItems.Add("FN")
+			m.lvSelected.Items.Add("Practice Area").SubItems.Add("55")
+			m.cboDelimiter.Text = ";"
+			m.cmdOK.PerformClick()
+			h.OnExport = Sub(f)
+				f.chkDocs.Checked = True
+				f.chkMetadata.Checked = True
+			End Sub
+			h.Run("ObviVio.ExportFolderCmd", session, "Drafts")
+
+			Dim lines = File.ReadAllLines(Path.Combine(h.ExportDir, "Metadata.txt"))
+			Assert.Equal("Filename;Practice Area", lines(0))
+			Assert.EndsWith("Drafts\Draft contract (4-1).docx;Corporate", lines(1))
+		End Using
+		Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\TorneFen\ObviVio", False)
+	End Sub
 End Class

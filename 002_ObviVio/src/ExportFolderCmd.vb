@@ -27,7 +27,7 @@ Public Class ExportFolderCmd
 		oExport = New frmExport
 		oExport.lblFolderName.Text = DravoLix.iFolder.Name
 		' The metadata choice is restored per user, as frmCSV does.
-		oExport.chkMetadata.Checked = (CStr(My.Computer.Registry.GetValue(DravoLix.SOFTWARE_REG_ENTRY_USER, "MetadataChecked", "0")) = "1")
+		oExport.chkMetadata.CheckState = If(CStr(My.Computer.Registry.GetValue(DravoLix.SOFTWARE_REG_ENTRY_USER, "MetadataChecked", "0")) = "1", CheckState.Checked, CheckState.Unchecked)
 		oExport.ShowDialog()
 		oExport.Close()
 	End Sub

@@ -7,9 +7,11 @@ Public Class ExportFromCSVCmd
 	Implements IMANEXTLib.ICommand
 
 	''' <summary>
-	''' The host hands in the session; the workspaces are searched in all of its databases.
+	''' The host hands in the selected folder, whose database gives the metadata captions, and the
+	''' session; the workspaces are searched in all of its databases.
 	''' </summary>
 	Public Sub Initialize(ByVal Context As IMANEXTLib.ContextItems) Implements IMANEXTLib.ICommand.Initialize
+		DravoLix.iFolder = Context.Item("SelectedFolder")
 		DravoLix.iSession = Context.Item("Session")
 	End Sub
 

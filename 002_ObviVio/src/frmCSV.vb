@@ -44,10 +44,10 @@ Public Class frmCSV
             'Set whether we should extract metadata or not depending on the saved setting
             If CStr(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\TorneFen\ObviVio\", "MetadataChecked", "0")) = "1" Then
                 'Check it
-                oExport.chkMetadata.Checked = True
+                oExport.chkMetadata.CheckState = CheckState.Checked
             Else
                 'Clear check
-                oExport.chkMetadata.Checked = False
+                oExport.chkMetadata.CheckState = CheckState.Unchecked
             End If
 
             'Show export form
@@ -55,7 +55,7 @@ Public Class frmCSV
             oExport.Close()
 
             'Close this form
-            Me.Close()
+            Me.DialogResult = DialogResult.OK
         Else
             MessageBox.Show("Invalid file selected")
         End If

@@ -57,7 +57,7 @@ Friend Class frmExport
 				txtExportDir.Focus()
 			Else
 				' ExportLog.txt is recreated on each run. Metadata.txt is appended to, and its
-				' header row is written only when the file is new.
+				' header row is written only when the file is new and the user chose field names.
 				If chkReport.CheckState = 1 Then
 					DravoLix.freport = System.IO.File.CreateText(txtExportDir.Text & "\ExportLog.txt")
 				End If
@@ -66,7 +66,7 @@ Friend Class frmExport
 						DravoLix.fmetadata = System.IO.File.AppendText(txtExportDir.Text & "\Metadata.txt")
 					Else
 						DravoLix.fmetadata = System.IO.File.CreateText(txtExportDir.Text & "\Metadata.txt")
-						WriteMetadataHeader()
+						If CStr(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\TorneFen\ObviVio\", "Header", "N")) = "Y" Then WriteMetadataHeader()
 					End If
 				End If
 				

@@ -55,26 +55,34 @@ Public Class CommandTests
 	End Sub
 
 	<Fact>
-	Public Sub CSVExportFindsTheListedWorkspaceInEveryDatabaseAndReportsTheUnknownOne()
+	Public Sub CSVExportFindsTheListedWorkspaceInEveryDatabaseReportsTheUnknownOneAndWritesCaptions()
+		DravoLix.iFolder = Nothing
 		Using h As New Host
 			Dim csv = Path.Combine(h.ExportDir, "list.csv")
 			File.WriteAllLines(csv, {"client;matter", "GAMMA;0003", "NOPE;9999"})
+			For Each v In {"MetadataChecked=1", "Metadata=FN,55", "Delimiter=;", "Header=Y"}
+				Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Software\TorneFen\ObviVio", v.Split("="c)(0), v.Split("="c)(1))
+			Next
 			h.OnCSV = Sub(f)
 				f.txtSeletedFile.Text = csv
 				f.txtDelimiter.Text = ";"
 				f.txtFieldMap.Text = "custom1;custom2"
 				f.chkHeaderRow.Checked = True
 			End Sub
+			Dim selectable As Boolean
 			h.OnExport = Sub(f)
+				selectable = f.cmdMetadata.Enabled
 				f.chkDocs.Checked = True
 				f.chkReport.Checked = True
 			End Sub
-			h.Run("ObviVio.ExportFromCSVCmd", Host.OpenSession())
+			h.Run("ObviVio.ExportFromCSVCmd", Host.OpenSession(), "Acme - Contract Review")
 
+			Assert.True(selectable)
 			Assert.Contains("Gamma - Merger/Main/Merger agreement (1-1).docx", h.Files())
 			Dim log = File.ReadAllText(Path.Combine(h.ExportDir, "ExportLog.txt"))
 			Assert.Contains("WARNING: No workspace found for NOPE;9999", log)
-			Assert.Equal(2, h.Files().Where(Function(f) f <> "list.csv").Count())
+			Assert.Equal("Filename;Practice Area", File.ReadLines(Path.Combine(h.ExportDir, "Metadata.txt")).First())
+			Assert.Equal(3, h.Files().Where(Function(f) f <> "list.csv").Count())
 		End Using
 	End Sub
 
@@ -97,26 +105,28 @@ Public Class CommandTests
 	End Sub
 
 	<Fact>
-	Public Sub MetadataFieldsChosenInTheirDialogHeadTheMetadataFile()
+	Public Sub MetadataFieldsChosenInTheirDialogHeadTheMetadataFileWhenFieldNamesAreAsked()
 		Dim session = Host.OpenSession()
-		Using h As New Host
-			DravoLix.iFolder = session.FindFolder("Drafts")
-			Dim m As New frmMetadata
-			m.Show()
-			m.lvSelected.Items.Add("Filename").SubItems.Add("FN")
-			m.lvSelected.Items.Add("Practice Area").SubItems.Add("55")
-			m.cboDelimiter.Text = ";"
-			m.cmdOK.PerformClick()
-			h.OnExport = Sub(f)
-				f.chkDocs.Checked = True
-				f.chkMetadata.Checked = True
-			End Sub
-			h.Run("ObviVio.ExportFolderCmd", session, "Drafts")
+		For Each header In {True, False}
+			Using h As New Host
+				DravoLix.iFolder = session.FindFolder("Drafts")
+				Dim m As New frmMetadata
+				m.Show()
+				m.lvSelected.Items.Add("Filename").SubItems.Add("FN")
+				m.lvSelected.Items.Add("Practice Area").SubItems.Add("55")
+				m.cboDelimiter.Text = ";"
+				m.chkHeaders.Checked = header
+				m.cmdOK.PerformClick()
+				h.OnExport = Sub(f)
+					f.chkDocs.Checked = True
+					f.chkMetadata.Checked = True
+				End Sub
+				h.Run("ObviVio.ExportFolderCmd", session, "Drafts")
 
-			Dim lines = File.ReadAllLines(Path.Combine(h.ExportDir, "Metadata.txt"))
-			Assert.Equal("Filename;Practice Area", lines(0))
-			Assert.EndsWith("Drafts\Draft contract (4-1).docx;Corporate", lines(1))
-		End Using
-		Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\TorneFen\ObviVio", False)
+				Dim lines = File.ReadAllLines(Path.Combine(h.ExportDir, "Metadata.txt"))
+				Assert.Equal(If(header, {"Filename;Practice Area"}, {}), lines.Take(lines.Length - 1))
+				Assert.EndsWith("Drafts\Draft contract (4-1).docx;Corporate", lines.Last())
+			End Using
+		Next
 	End Sub
 End Class

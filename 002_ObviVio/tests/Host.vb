@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Test helpers: opens the sample session, runs a command as the host example does, and answers
-''' the dialogs that it shows (trial notice, CSV form, export form, message boxes).
+''' the dialogs that it shows (trial notice, CSV form, export form, message boxes); clears the user's
+''' settings at the end.
 ''' </summary>
 Friend Class Host
 	Implements IDisposable
@@ -42,8 +43,6 @@ Friend Class Host
 
 	Private Sub tmr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmr.Tick
 		For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-			' Under Mono the CSV form's own Me.Close does not end its dialog once the export form ends; a result does.
-			If TypeOf f Is frmCSV AndAlso seen.Contains(f) AndAlso seen.OfType(Of frmExport).Any(Function(x) x.IsDisposed) Then f.DialogResult = DialogResult.Cancel
 			If seen.Contains(f) OrElse Not f.Visible Then Continue For
 			seen.Add(f)
 			Shown.Add(f.GetType().Name & ": " & f.Text)
@@ -69,5 +68,6 @@ Friend Class Host
 	Public Sub Dispose() Implements IDisposable.Dispose
 		tmr.Stop()
 		Directory.Delete(ExportDir, True)
+		Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\TorneFen\ObviVio", False)
 	End Sub
 End Class

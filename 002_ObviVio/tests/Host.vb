@@ -6,7 +6,6 @@
 Friend Class Host
 	Implements IDisposable
 
-	Public Shared ReadOnly DataFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sample.xml")
 	Private WithEvents tmr As New Timer
 	Private ReadOnly seen As New List(Of Form)
 	Public OnExport As Action(Of frmExport)
@@ -21,8 +20,8 @@ Friend Class Host
 		tmr.Start()
 	End Sub
 
-	Public Shared Function OpenSession() As Com.Interwoven.WorkSite.iManage.IManSession
-		Return New Com.Interwoven.WorkSite.iManage.ManDMS().CreateSession(DataFile)
+	Public Shared Function OpenSession(Optional ByVal dataFile As String = "sample.xml") As Com.Interwoven.WorkSite.iManage.IManSession
+		Return New Com.Interwoven.WorkSite.iManage.ManDMS().CreateSession(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, dataFile))
 	End Function
 
 	''' <summary>Creates the command by its ProgId and runs it, as the host example does.</summary>

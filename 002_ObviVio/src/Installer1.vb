@@ -160,8 +160,10 @@ Imports Microsoft.Win32
         Try
             regkey = Registry.LocalMachine.OpenSubKey(strKey, True)
             regkey.DeleteSubKey(strSubKey)
+            regkey.Close()
             regkey = Nothing
         Catch ex As Exception
+            If regkey IsNot Nothing Then regkey.Close()
 
         End Try
     End Sub

@@ -53,10 +53,12 @@ Public Class frmCSV
             'Show export form
             oExport.ShowDialog()
             oExport.Close()
+            oExport.Dispose()
 
             'Close this form
             Me.DialogResult = DialogResult.OK
         Else
+            oExport.Dispose()
             MessageBox.Show("Invalid file selected")
         End If
 

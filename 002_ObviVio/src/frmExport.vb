@@ -129,11 +129,12 @@ Friend Class frmExport
 					MsgBox("Export complete:" & Str(intdocs) & " documents exported to " & txtExportDir.Text, , "Folder Export")
 				End If
 			End If
-			' The streams are closed under the same checkbox tests that opened them.
-			If chkReport.CheckState = 1 Then
+			' The streams are closed under the same checkbox tests that opened them. A missing
+			' directory opens none, and on a first run there is none yet to close.
+			If chkReport.CheckState = 1 AndAlso DravoLix.freport IsNot Nothing Then
 				DravoLix.freport.Close()
 			End If
-			If chkMetadata.CheckState = 1 Then
+			If chkMetadata.CheckState = 1 AndAlso DravoLix.fmetadata IsNot Nothing Then
 				DravoLix.fmetadata.Close()
 			End If
 			DravoLix.bolProcessing = False
@@ -260,6 +261,7 @@ Friend Class frmExport
 		Catch ex As Exception
 			' Any exception ends the whole import, leaving just its message in the report.
 			WriteReport(ex.Message)
+			If sr IsNot Nothing Then sr.Close()
 		End Try
 		
 		objIFolders = Nothing
@@ -338,7 +340,7 @@ Friend Class frmExport
 			strNewFile = strNewPath & "\" & dir & " " & CheckName(iDoc.Description & " (" & Trim(Str(iDoc.Number)) & "-" & Trim(Str(iDoc.Version)) & ")." & iDoc.Extension)
 			
 			If Len(strNewFile) > 254 Then
-				strNewFile = strNewPath & "\" & dir & " " & CheckName(iDoc.Description & " (" & Trim(Str(iDoc.Number)) & "-" & Trim(Str(iDoc.Version)) & ")." & iDoc.Extension)
+				strNewFile = strNewPath & "\" & dir & " " & CheckName("(" & Trim(Str(iDoc.Number)) & "-" & Trim(Str(iDoc.Version)) & ")." & iDoc.Extension)
 			End If
 		End If
 		' If the name is still too long, the file goes to <export dir>\<workspace>\Extra, and the
@@ -453,14 +455,15 @@ Friend Class frmExport
 					End If
 				ElseIf chkMail.CheckState = 0 And chkAttachments.CheckState = 1 Then
 					' Attachments only: the message is still fetched to disk so Outlook can open
-					' it, then deleted. Because the file is gone, the timestamp step below passes
-					' it by.
+					' it, then deleted and taken off the count. Because the file is gone, the
+					' timestamp step below passes it by.
 					intdocs = intdocs + 1
 					strNewFile = GetExportFileName(intdocs, strNewPath, iDoc, iFldr)
 					iDoc.GetCopy(strNewFile, Com.Interwoven.WorkSite.iManage.imGetCopyOptions.imNativeFormat)
 					ExportAttachments(iDoc, strNewFile, intdocs, strNewPath, iFldr)
 					lblProgress.Text = strNewFile
 					Kill(strNewFile)
+					intdocs = intdocs - 1
 				End If
 			Else
 				If chkDocs.CheckState = 1 Then
@@ -514,7 +517,13 @@ Friend Class frmExport
 				End If
 			End If
 		Catch ex As Exception
-			
+			' A copy that fails, such as to a bad path, is reported and counted as unsuccessful, and
+			' an email, counted before its copy, is taken off the exported count.
+			WriteReport("ERROR: " & iDoc.Database.Name & "-" & iDoc.Number.ToString & "-" & iDoc.Version.ToString & " " & iDoc.Description & " - " & ex.Message)
+			If System.IO.File.Exists(strNewFile) = False Then
+				intFailed = intFailed + 1
+				If iDoc.GetAttributeValueByID((Com.Interwoven.WorkSite.iManage.imProfileAttributeID.imProfileType)) = "MIME" Then intdocs = intdocs - 1
+			End If
 		End Try
 	End Sub
 	''' <summary>
@@ -560,7 +569,7 @@ Friend Class frmExport
 					intdocs = intdocs + 1
 					
 					strFileName = GetAttachmentExportFileName(intdocs, strNewPath, iDoc, objNewItem.Attachments.Item(i))
-					If Len(strDocName) < 253 Then
+					If Len(strFileName) < 253 Then
 						j = 1
 						' On a name clash the parent message path loses its last four characters
 						' and gains _1_, _2_ and so on before the attachment name. For example,
@@ -585,7 +594,7 @@ Friend Class frmExport
 					Else
 						intdocs = intdocs - 1
 						intFailed = intFailed + 1
-						WriteReport("Attachment for email: " & iDoc.Description & " (" & Trim(Str(iDoc.Number)) & "-" & Trim(Str(iDoc.Version)) & ")." & iDoc.Extension & vbCrLf & "Cannot be exported as the export path would be too long - " & strDocName)
+						WriteReport("Attachment for email: " & iDoc.Description & " (" & Trim(Str(iDoc.Number)) & "-" & Trim(Str(iDoc.Version)) & ")." & iDoc.Extension & vbCrLf & "Cannot be exported as the export path would be too long - " & strFileName)
 						MsgBox("Attachment for email: " & iDoc.Description & " (" & Trim(Str(iDoc.Number)) & "-" & Trim(Str(iDoc.Version)) & ")." & iDoc.Extension & vbCrLf & "Cannot be exported as the export path would be too long", , "Export Error")
 					End If
 				Next i
@@ -918,8 +927,9 @@ Friend Class frmExport
 			objSearchParameters = objDatabase.Session.DMS.CreateProfileSearchParameters
 			' The highest document number is estimated by walking back one day at a time from
 			' today until some day has created documents. The largest number among that day's
-			' documents is taken.
-			strExtractDate = Now.ToString("d/M/yyyy")
+			' documents is taken. Dates are written in the machine's short date format, the one
+			' that CDate and the search read.
+			strExtractDate = Now.ToString("d")
 			Do 
 				WriteReport("Searching date : " & strExtractDate)
 				' The row limit is raised while probing dates and set back to DravoLix.intMax
@@ -931,7 +941,7 @@ Friend Class frmExport
 				objSearchParameters.Add((Com.Interwoven.WorkSite.iManage.imProfileAttributeID.imProfileCreateDate), strExtractDate)
 				objDocs = objDatabase.SearchDocuments(objSearchParameters, True)
 				System.Windows.Forms.Application.DoEvents()
-				strExtractDate = DateAdd(DateInterval.Day, -1, CDate(strExtractDate)).ToString("d/M/yyyy")
+				strExtractDate = DateAdd(DateInterval.Day, -1, CDate(strExtractDate)).ToString("d")
 			Loop While objDocs.Count <= 0
 			' ItemByIndex is 1-based, so after sorting with clsDocNumSort the item at Count is the
 			' last one.
@@ -951,6 +961,8 @@ Friend Class frmExport
 			
 			objDatabase.Session.MaxRowsForSearch = DravoLix.intMax
 		Catch ex As Exception
+			WriteReport("ERROR: " & ex.Message)
+			objDatabase.Session.MaxRowsForSearch = DravoLix.intMax
 		End Try
 		objSort = Nothing
 		objDocs = Nothing
@@ -1087,7 +1099,12 @@ Friend Class frmExport
 									' and land in the same Extra directory. Only document folders
 									' and tabs are descended into; other subfolder types are
 									' passed over without a report line.
-									ExportFolders(iSubFolder, strNewfile2, Trim(iSubFolder.Name))
+									Try
+										ExportFolders(iSubFolder, strNewfile2, Trim(iSubFolder.Name))
+									Catch ex As Exception
+										WriteReport("ERROR: " & ex.Message)
+										intFailed = intFailed + 1
+									End Try
 							End Select
 						Else
 							Exit For

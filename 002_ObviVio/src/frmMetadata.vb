@@ -14,7 +14,8 @@ Friend Class frmMetadata
 	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
 		SaveData()
         'UPGRADE_NOTE: Unload was upgraded to System.Windows.Forms.Form.Close. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="DDC4CC2C-B2DF-48E1-BDB8-3BCBF98604AE"'
-		Me.Close()
+		' Without a delimiter SaveData only asks for one, and the dialog stays open.
+		If cboDelimiter.Text <> "" Then Me.Close()
 	End Sub
 	''' <summary>
 	''' Saves the selected attribute IDs, not their captions, so LoadData can rebuild the captions

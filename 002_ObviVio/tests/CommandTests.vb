@@ -114,6 +114,10 @@ Public Class CommandTests
 				m.Show()
 				m.lvSelected.Items.Add("Filename").SubItems.Add("FN")
 				m.lvSelected.Items.Add("Practice Area").SubItems.Add("55")
+				' OK without a delimiter asks for one and keeps the dialog open.
+				m.cboDelimiter.Text = ""
+				m.cmdOK.PerformClick()
+				Assert.True(m.Visible)
 				m.cboDelimiter.Text = ";"
 				m.chkHeaders.Checked = header
 				m.cmdOK.PerformClick()

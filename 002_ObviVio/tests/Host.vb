@@ -7,7 +7,7 @@ Friend Class Host
 	Implements IDisposable
 
 	Private WithEvents tmr As New Timer
-	Private ReadOnly seen As New List(Of Form)
+	Public ReadOnly Seen As New List(Of Form)
 	Public OnExport As Action(Of frmExport)
 	Public OnCSV As Action(Of frmCSV)
 	Public Shown As New List(Of String)

@@ -72,7 +72,9 @@ namespace Uninstall
 			 		}
 			 		// If the key cannot be opened, or the subkey has its own subkeys, the call
 			 		// throws and the catch below drops it.
-			 		Registry.LocalMachine.OpenSubKey(strKey, true).DeleteSubKey(strSubKey);
+			 		using (RegistryKey key = Registry.LocalMachine.OpenSubKey(strKey, true)) {
+			 			key.DeleteSubKey(strSubKey);
+			 		}
 			 } catch (Exception ex) {
 			 }
 			

@@ -11,8 +11,8 @@ Public Class ExportFolderCmd
 	''' The host hands in the selected folder and its session.
 	''' </summary>
 	Public Sub Initialize(ByVal Context As IMANEXTLib.ContextItems) Implements IMANEXTLib.ICommand.Initialize
-		DravoLix.iFolder = Context.Item("SelectedFolder")
-		DravoLix.iSession = Context.Item("Session")
+		Globals.iFolder = Context.Item("SelectedFolder")
+		Globals.iSession = Context.Item("Session")
 	End Sub
 
 	''' <summary>
@@ -23,11 +23,11 @@ Public Class ExportFolderCmd
 
 	Public Sub Execute() Implements IMANEXTLib.ICommand.Execute
 		Dim oExport As frmExport
-		DravoLix.CheckLicence()
+		Globals.CheckLicence()
 		oExport = New frmExport
-		oExport.lblFolderName.Text = DravoLix.iFolder.Name
+		oExport.lblFolderName.Text = Globals.iFolder.Name
 		' The metadata choice is restored per user, as frmCSV does.
-		oExport.chkMetadata.CheckState = If(CStr(My.Computer.Registry.GetValue(DravoLix.SOFTWARE_REG_ENTRY_USER, "MetadataChecked", "0")) = "1", CheckState.Checked, CheckState.Unchecked)
+		oExport.chkMetadata.CheckState = If(CStr(My.Computer.Registry.GetValue(Globals.SOFTWARE_REG_ENTRY_USER, "MetadataChecked", "0")) = "1", CheckState.Checked, CheckState.Unchecked)
 		oExport.ShowDialog()
 		oExport.Close()
 	End Sub

@@ -11,8 +11,8 @@ Public Class ExportFromCSVCmd
 	''' session; the workspaces are searched in all of its databases.
 	''' </summary>
 	Public Sub Initialize(ByVal Context As IMANEXTLib.ContextItems) Implements IMANEXTLib.ICommand.Initialize
-		DravoLix.iFolder = Context.Item("SelectedFolder")
-		DravoLix.iSession = Context.Item("Session")
+		Globals.iFolder = Context.Item("SelectedFolder")
+		Globals.iSession = Context.Item("Session")
 	End Sub
 
 	''' <summary>
@@ -23,7 +23,7 @@ Public Class ExportFromCSVCmd
 
 	Public Sub Execute() Implements IMANEXTLib.ICommand.Execute
 		Dim oCSV As frmCSV
-		DravoLix.CheckLicence()
+		Globals.CheckLicence()
 		oCSV = New frmCSV
 		oCSV.ShowDialog()
 	End Sub

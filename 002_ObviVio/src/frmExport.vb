@@ -45,8 +45,8 @@ Friend Class frmExport
 		' The OK button doubles as Stop. The export loops call DoEvents, so a second click arrives
 		' here while bolProcessing is True, and clearing it makes every loop stop at its next
 		' check.
-		If DravoLix.bolProcessing = False Then
-			DravoLix.bolProcessing = True
+		If Globals.bolProcessing = False Then
+			Globals.bolProcessing = True
 			btnOK.Text = "Stop"
 			btnCancel.Enabled = False
 			intdocs = 0
@@ -59,13 +59,13 @@ Friend Class frmExport
 				' ExportLog.txt is recreated on each run. Metadata.txt is appended to, and its
 				' header row is written only when the file is new and the user chose field names.
 				If chkReport.CheckState = 1 Then
-					DravoLix.freport = System.IO.File.CreateText(txtExportDir.Text & "\ExportLog.txt")
+					Globals.freport = System.IO.File.CreateText(txtExportDir.Text & "\ExportLog.txt")
 				End If
 				If chkMetadata.CheckState = 1 Then
 					If System.IO.File.Exists(txtExportDir.Text & "\Metadata.txt") = True Then
-						DravoLix.fmetadata = System.IO.File.AppendText(txtExportDir.Text & "\Metadata.txt")
+						Globals.fmetadata = System.IO.File.AppendText(txtExportDir.Text & "\Metadata.txt")
 					Else
-						DravoLix.fmetadata = System.IO.File.CreateText(txtExportDir.Text & "\Metadata.txt")
+						Globals.fmetadata = System.IO.File.CreateText(txtExportDir.Text & "\Metadata.txt")
 						If CStr(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\TorneFen\ObviVio\", "Header", "N")) = "Y" Then WriteMetadataHeader()
 					End If
 				End If
@@ -91,12 +91,12 @@ Friend Class frmExport
 						' A subscription folder is walked one level here. Nested subscription
 						' folders go through RecurseCategory, and each child gets its own
 						' directory under the export dir.
-						If DravoLix.iFolder.ObjectType.ObjectType = Com.Interwoven.WorkSite.iManage.imObjectType.imTypeSubscriptionFolder Then
+						If Globals.iFolder.ObjectType.ObjectType = Com.Interwoven.WorkSite.iManage.imObjectType.imTypeSubscriptionFolder Then
 							strStart = ""
-							iFolderShortcut = DravoLix.iFolder
+							iFolderShortcut = Globals.iFolder
 							
 							For Each iSubfolder In iFolderShortcut.SubFolders
-								If DravoLix.bolProcessing = True Then
+								If Globals.bolProcessing = True Then
 									
 									Select Case iSubfolder.ObjectType.ObjectType
 										Case Com.Interwoven.WorkSite.iManage.imObjectType.imTypeFolderShortcut
@@ -119,7 +119,7 @@ Friend Class frmExport
 							Next iSubfolder
 						Else
 							
-							ExportFolders(DravoLix.iFolder, txtExportDir.Text, Trim(DravoLix.iFolder.Name))
+							ExportFolders(Globals.iFolder, txtExportDir.Text, Trim(Globals.iFolder.Name))
 						End If
 					End If
 					' The dialog is hidden before the completion report and message. The intdocs
@@ -131,19 +131,19 @@ Friend Class frmExport
 			End If
 			' The streams are closed under the same checkbox tests that opened them. A missing
 			' directory opens none, and on a first run there is none yet to close.
-			If chkReport.CheckState = 1 AndAlso DravoLix.freport IsNot Nothing Then
-				DravoLix.freport.Close()
+			If chkReport.CheckState = 1 AndAlso Globals.freport IsNot Nothing Then
+				Globals.freport.Close()
 			End If
-			If chkMetadata.CheckState = 1 AndAlso DravoLix.fmetadata IsNot Nothing Then
-				DravoLix.fmetadata.Close()
+			If chkMetadata.CheckState = 1 AndAlso Globals.fmetadata IsNot Nothing Then
+				Globals.fmetadata.Close()
 			End If
-			DravoLix.bolProcessing = False
+			Globals.bolProcessing = False
 			btnOK.Text = "OK"
 			btnCancel.Enabled = True
 		Else
 			If btnOK.Text = "Stop" Then
 				If MsgBox("Are you sure you want to stop exporting ?", MsgBoxStyle.YesNo, "Stop Export ?") = MsgBoxResult.Yes Then
-					DravoLix.bolProcessing = False
+					Globals.bolProcessing = False
 				End If
 			End If
 		End If
@@ -172,14 +172,14 @@ Friend Class frmExport
 		' Custom2=0001.
 		strFieldMap = strCSVFieldMap.Split((CChar((strCSVDelimiter))))
 		
-		objSearchParameters = DravoLix.iSession.DMS.CreateProfileSearchParameters
-		objWorkspaceParameters = DravoLix.iSession.DMS.CreateWorkspaceSearchParameters
+		objSearchParameters = Globals.iSession.DMS.CreateProfileSearchParameters
+		objWorkspaceParameters = Globals.iSession.DMS.CreateWorkspaceSearchParameters
 		objDatabases = New Com.Interwoven.WorkSite.iManage.ManStrings
 		
 		Try
 			
 			' Workspaces are searched across every database in the session.
-			For Each objDB In DravoLix.iSession.Databases
+			For Each objDB In Globals.iSession.Databases
 				objDatabases.Add(objDB.Name)
 			Next objDB
 			
@@ -238,7 +238,7 @@ Friend Class frmExport
 						
 						' Every workspace matching a line is exported; a line with no match only
 						' writes a warning.
-						objIFolders = DravoLix.iSession.SearchWorkspaces(objDatabases, objSearchParameters, objWorkspaceParameters)
+						objIFolders = Globals.iSession.SearchWorkspaces(objDatabases, objSearchParameters, objWorkspaceParameters)
 						If objIFolders.Count > 0 Then
 							For Each objIFolder In objIFolders
 								WriteReport("Exporting workspace found from CSV input " & strLine & " - Workspace : " & objIFolder.Name)
@@ -604,15 +604,15 @@ Friend Class frmExport
 		objNewItem = Nothing
 	End Sub
 	''' <summary>
-	''' Every line always goes to the application log through DravoLix.WriteLog. The timestamped
+	''' Every line always goes to the application log through Globals.WriteLog. The timestamped
 	''' export report line is added only when Create Report is checked.
 	''' </summary>
 	Private Sub WriteReport(ByRef strString As String)
 		
 		If chkReport.CheckState = 1 Then
-			DravoLix.freport.WriteLine(Now.ToString & " " & strString)
+			Globals.freport.WriteLine(Now.ToString & " " & strString)
 		End If
-		DravoLix.WriteLog(DravoLix.flog, DravoLix.bolLog, strString)
+		Globals.WriteLog(Globals.flog, Globals.bolLog, strString)
 	End Sub
 	
 	''' <summary>
@@ -675,7 +675,7 @@ Friend Class frmExport
 							End If
 					End Select
 				Next i
-				DravoLix.fmetadata.WriteLine(strMetadata)
+				Globals.fmetadata.WriteLine(strMetadata)
 			End If
 			
 		Catch ex As Exception
@@ -712,9 +712,9 @@ Friend Class frmExport
 				arr = Split(strHeader, ",")
 				For i = LBound(arr) To UBound(arr)
 					If strMetadata = "" Then
-						strMetadata = strQuote & DravoLix.GetCaptionName(arr(i)) & strQuote
+						strMetadata = strQuote & Globals.GetCaptionName(arr(i)) & strQuote
 					Else
-						strMetadata = strMetadata & strDelimiter & strQuote & DravoLix.GetCaptionName(arr(i)) & strQuote
+						strMetadata = strMetadata & strDelimiter & strQuote & Globals.GetCaptionName(arr(i)) & strQuote
 					End If
 				Next i
 				
@@ -722,7 +722,7 @@ Friend Class frmExport
 		Catch ex As Exception
 		End Try
 		
-		DravoLix.fmetadata.WriteLine(strMetadata)
+		Globals.fmetadata.WriteLine(strMetadata)
 	End Sub
 	
 	Private Sub ExtraDocsExport(ByRef objFolder As Com.Interwoven.WorkSite.iManage.IManFolder, ByRef strNewPath As String)
@@ -741,12 +741,12 @@ Friend Class frmExport
 		
 		' A range size of zero would make each range end one below its start, so the loop would
 		' never advance. Zero therefore falls back to 9999.
-		If DravoLix.intMax = 0 Then DravoLix.intMax = 9999
+		If Globals.intMax = 0 Then Globals.intMax = 9999
 		
-		intRangeSize = DravoLix.intMax
+		intRangeSize = Globals.intMax
 		
-		lblExtra.Text = "Folder exceeds " & DravoLix.intMax.ToString & " docs, exporting all docs"
-		WriteReport("Folder exceeds " & DravoLix.intMax.ToString & " docs, exporting all docs from " & objFolder.Name)
+		lblExtra.Text = "Folder exceeds " & Globals.intMax.ToString & " docs, exporting all docs"
+		WriteReport("Folder exceeds " & Globals.intMax.ToString & " docs, exporting all docs from " & objFolder.Name)
 		
 		' lMax is reset to zero at the start of each run, so this lookup happens once per run and
 		' is reused for later capped folders.
@@ -759,7 +759,7 @@ Friend Class frmExport
 		objSearchParameters = objFolder.Database.Session.DMS.CreateProfileSearchParameters
 		
 		Do
-			If DravoLix.bolProcessing = False Then
+			If Globals.bolProcessing = False Then
 				Exit Do
 			End If
 			
@@ -781,7 +781,7 @@ Friend Class frmExport
 			If objDocs.Count > 0 Then
 				For Each objDocument In objDocs
 					Try
-						If DravoLix.bolProcessing = True Then
+						If Globals.bolProcessing = True Then
 							Select Case objDocument.ObjectType.ObjectType
 								Case Com.Interwoven.WorkSite.iManage.imObjectType.imTypeDocument
 									ExportDoc(objDocument, strNewPath, objFolder)
@@ -815,7 +815,7 @@ Friend Class frmExport
 	End Sub
 	
 	''' <summary>
-	''' Scans forward from 1 in blocks of DravoLix.intMax until one holds documents of the folder,
+	''' Scans forward from 1 in blocks of Globals.intMax until one holds documents of the folder,
 	''' and returns the lowest number found, or 0.
 	''' </summary>
 	Private Function FindStartDocNum(ByRef objFolder As Com.Interwoven.WorkSite.iManage.IManFolder) As Integer
@@ -830,7 +830,7 @@ Friend Class frmExport
 		Dim objSearchParameters As Com.Interwoven.WorkSite.iManage.IManProfileSearchParameters
 		
 		intStartDocNum = 1
-		intRangeSize = DravoLix.intMax
+		intRangeSize = Globals.intMax
 		
 		lMax = FindLastDocNum(objFolder.Database)
 		
@@ -932,7 +932,7 @@ Friend Class frmExport
 			strExtractDate = Now.ToString("d")
 			Do 
 				WriteReport("Searching date : " & strExtractDate)
-				' The row limit is raised while probing dates and set back to DravoLix.intMax
+				' The row limit is raised while probing dates and set back to Globals.intMax
 				' afterwards. The content-count test in ExportFolders compares against that same
 				' value.
 				objDatabase.Session.MaxRowsForSearch = 9999
@@ -959,10 +959,10 @@ Friend Class frmExport
 			
 			WriteReport("Highest document number found : " & FindLastDocNum)
 			
-			objDatabase.Session.MaxRowsForSearch = DravoLix.intMax
+			objDatabase.Session.MaxRowsForSearch = Globals.intMax
 		Catch ex As Exception
 			WriteReport("ERROR: " & ex.Message)
-			objDatabase.Session.MaxRowsForSearch = DravoLix.intMax
+			objDatabase.Session.MaxRowsForSearch = Globals.intMax
 		End Try
 		objSort = Nothing
 		objDocs = Nothing
@@ -971,7 +971,7 @@ Friend Class frmExport
 	End Function
 	
 	Private Sub ExportFolders(ByRef iFldr As Com.Interwoven.WorkSite.iManage.IManFolder, ByRef strPath As String, ByRef strNewdir As String)
-		If DravoLix.bolProcessing = False Then
+		If Globals.bolProcessing = False Then
 			Exit Sub
 		End If
 		
@@ -1055,16 +1055,16 @@ Friend Class frmExport
 				
 				iFldr.Contents.Refresh()
 				
-				' A content count exactly equal to DravoLix.intMax is treated as a listing cut off
+				' A content count exactly equal to Globals.intMax is treated as a listing cut off
 				' at the search row limit. The folder is then exported by document-number ranges
 				' instead of from Contents, except in a trial, whose cap of 10 stays.
-				If iFldr.Contents.Count = DravoLix.intMax And DravoLix.bolTrial = False Then
+				If iFldr.Contents.Count = Globals.intMax And Globals.bolTrial = False Then
 					ExtraDocsExport(iFldr, strFullPath)
 				Else
 					
 					For Each iContent In iFldr.Contents
 						Try
-							If DravoLix.bolProcessing = True Then
+							If Globals.bolProcessing = True Then
 								Select Case iContent.ObjectType.ObjectType
 									Case Com.Interwoven.WorkSite.iManage.imObjectType.imTypeDocument
 										iDoc = iContent
@@ -1091,7 +1091,7 @@ Friend Class frmExport
 				
 				Try
 					For Each iSubFolder In iFldr.SubFolders
-						If DravoLix.bolProcessing = True Then
+						If Globals.bolProcessing = True Then
 							Select Case iSubFolder.ObjectType.ObjectType
 								Case Com.Interwoven.WorkSite.iManage.imObjectType.imTypeDocumentFolder, Com.Interwoven.WorkSite.iManage.imObjectType.imTypeTab
 									' Subfolders are built under strNewfile2, the unredirected

@@ -43,7 +43,7 @@ Public Class CommandTests
 
 	<Fact>
 	Public Sub MyMattersExportResolvesShortcutsAndTheTrialCapsEachFolderAtTen()
-		DravoLix.intMax = 9999
+		Globals.intMax = 9999
 		Using h As New Host
 			h.OnExport = Sub(f) f.chkDocs.Checked = True
 			h.Run("ObviVio.ExportFolderCmd", Host.OpenSession(), "My Matters")
@@ -56,7 +56,7 @@ Public Class CommandTests
 
 	<Fact>
 	Public Sub CSVExportFindsTheListedWorkspaceInEveryDatabaseReportsTheUnknownOneAndWritesCaptions()
-		DravoLix.iFolder = Nothing
+		Globals.iFolder = Nothing
 		Using h As New Host
 			Dim csv = Path.Combine(h.ExportDir, "list.csv")
 			File.WriteAllLines(csv, {"client;matter", "GAMMA;0003", "NOPE;9999"})
@@ -109,7 +109,7 @@ Public Class CommandTests
 		Dim session = Host.OpenSession()
 		For Each header In {True, False}
 			Using h As New Host
-				DravoLix.iFolder = session.FindFolder("Drafts")
+				Globals.iFolder = session.FindFolder("Drafts")
 				Dim m As New frmMetadata
 				m.Show()
 				m.lvSelected.Items.Add("Filename").SubItems.Add("FN")

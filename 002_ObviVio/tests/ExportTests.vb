@@ -20,11 +20,11 @@ Public Class ExportTests
 						f.chkReport.Checked = True
 					End Sub
 					' As the commands leave it after a licence check that passes.
-					DravoLix.iSession = Host.OpenSession("range.xml")
-					DravoLix.iFolder = DravoLix.iSession.FindFolder(Folder)
-					DravoLix.bolTrial = False
-					DravoLix.intMax = 10
-					DravoLix.iSession.MaxRowsForSearch = DravoLix.intMax
+					Globals.iSession = Host.OpenSession("range.xml")
+					Globals.iFolder = Globals.iSession.FindFolder(Folder)
+					Globals.bolTrial = False
+					Globals.intMax = 10
+					Globals.iSession.MaxRowsForSearch = Globals.intMax
 					Dim export As New frmExport
 					export.ShowDialog()
 					export.Close()
@@ -64,7 +64,7 @@ Public Class ExportTests
 
 	<Fact>
 	Public Sub AMissingExportDirectoryOnTheFirstRunLeavesTheFormReadyForAnother()
-		DravoLix.freport = Nothing
+		Globals.freport = Nothing
 		Using h As New Host
 			Dim export As New frmExport
 			export.Show()
@@ -75,7 +75,7 @@ Public Class ExportTests
 			export.btnOK.PerformClick()
 
 			Assert.Equal("OK", export.btnOK.Text)
-			Assert.False(DravoLix.bolProcessing)
+			Assert.False(Globals.bolProcessing)
 			export.Close()
 		End Using
 	End Sub

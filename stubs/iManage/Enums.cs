@@ -1,7 +1,7 @@
 /*
  * Stand-in for the document management client API (the server cannot be had here): the enums
  * that the add-in and the interop part use. Profile attribute numbers follow the add-in's caption
- * table (DravoLix.GetCaptionName): 0 database, 1 number, ... 25-54 Custom1-30, 81 edit time,
+ * table (Globals.GetCaptionName): 0 database, 1 number, ... 25-54 Custom1-30, 81 edit time,
  * 82 extension.
  */
 namespace Com.Interwoven.WorkSite.iManage

@@ -7,7 +7,7 @@ Imports System.Runtime.InteropServices
 Imports System.Security.Cryptography
 Imports Microsoft.Win32
 
-Module DravoLix
+Module Globals
 
     ''' <summary>
     ''' Machine-wide key path. The trailing backslash lets GetValue take the key path as it stands.

@@ -6,5 +6,5 @@ dotnet build ObviVio.slnx
 export MONO_IOMAP=all
 runner="$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48" -name xunit.console.exe)"
 xvfb-run -a -s "-screen 0 1024x768x24" mono "$runner" \
-  003_Uninstall/tests/bin/Debug/net48/Uninstall.Tests.dll \
-  002_ObviVio/tests/bin/Debug/net48/ObviVio.Tests.dll -parallel none
+  Uninstall/tests/bin/Debug/net48/Uninstall.Tests.dll \
+  ObviVio/tests/bin/Debug/net48/ObviVio.Tests.dll -parallel none

@@ -58,10 +58,10 @@ Friend Class frmExport
 			Else
 				' ExportLog.txt is recreated on each run. Metadata.txt is appended to, and its
 				' header row is written only when the file is new and the user chose field names.
-				If chkReport.CheckState = 1 Then
+				If chkReport.CheckState = CheckState.Checked Then
 					Globals.freport = System.IO.File.CreateText(txtExportDir.Text & "\ExportLog.txt")
 				End If
-				If chkMetadata.CheckState = 1 Then
+				If chkMetadata.CheckState = CheckState.Checked Then
 					If System.IO.File.Exists(txtExportDir.Text & "\Metadata.txt") = True Then
 						Globals.fmetadata = System.IO.File.AppendText(txtExportDir.Text & "\Metadata.txt")
 					Else
@@ -77,8 +77,7 @@ Friend Class frmExport
 					My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\TorneFen\ObviVio\", "MetadataChecked", "0")
 				End If
 				
-				' CheckState 0 is Unchecked and 1 is Checked.
-				If chkDocs.CheckState = 0 And chkMail.CheckState = 0 And chkAttachments.CheckState = 0 Then
+				If chkDocs.CheckState = CheckState.Unchecked And chkMail.CheckState = CheckState.Unchecked And chkAttachments.CheckState = CheckState.Unchecked Then
 					MsgBox("You must select one or more items to export")
 					chkDocs.Focus()
 				Else
@@ -131,10 +130,10 @@ Friend Class frmExport
 			End If
 			' The streams are closed under the same checkbox tests that opened them. A missing
 			' directory opens none, and on a first run there is none yet to close.
-			If chkReport.CheckState = 1 AndAlso Globals.freport IsNot Nothing Then
+			If chkReport.CheckState = CheckState.Checked AndAlso Globals.freport IsNot Nothing Then
 				Globals.freport.Close()
 			End If
-			If chkMetadata.CheckState = 1 AndAlso Globals.fmetadata IsNot Nothing Then
+			If chkMetadata.CheckState = CheckState.Checked AndAlso Globals.fmetadata IsNot Nothing Then
 				Globals.fmetadata.Close()
 			End If
 			Globals.bolProcessing = False
@@ -170,7 +169,7 @@ Friend Class frmExport
 		' same delimiter as the data lines, so position i of the map names the attribute for
 		' column i. Example: map "custom1,custom2" with line "ACME,0001" searches Custom1=ACME and
 		' Custom2=0001.
-		strFieldMap = strCSVFieldMap.Split((CChar((strCSVDelimiter))))
+		strFieldMap = strCSVFieldMap.Split(CChar(strCSVDelimiter))
 		
 		objSearchParameters = Globals.iSession.DMS.CreateProfileSearchParameters
 		objWorkspaceParameters = Globals.iSession.DMS.CreateWorkspaceSearchParameters
@@ -192,7 +191,7 @@ Friend Class frmExport
 				End If
 				Do Until sr.EndOfStream = True
 					strLine = sr.ReadLine()
-					strArray = strLine.Split((CChar((strCSVDelimiter))))
+					strArray = strLine.Split(CChar(strCSVDelimiter))
 					
 					' A line with a different column count, or a map entry other than custom1 to
 					' custom12, custom29 or custom30, stops every remaining line. Field names
@@ -418,7 +417,7 @@ Friend Class frmExport
 			' attachments only. With both boxes unchecked an email is skipped without being
 			' counted.
 			If iDoc.GetAttributeValueByID((Com.Interwoven.WorkSite.iManage.imProfileAttributeID.imProfileType)) = "MIME" Then
-				If chkMail.CheckState = 1 And chkAttachments.CheckState = 0 Then
+				If chkMail.CheckState = CheckState.Checked And chkAttachments.CheckState = CheckState.Unchecked Then
 					' Emails are counted before naming, so the prefix number matches this item. A
 					' failed length check takes the count back off.
 					intdocs = intdocs + 1
@@ -437,7 +436,7 @@ Friend Class frmExport
 						WriteReport("Document: " & iDoc.Description & " (" & iDoc.Number.ToString & "-" & iDoc.Version.ToString & ")." & iDoc.Extension & vbCrLf & "Cannot be exported as the export path would be too long - " & strNewFile)
 						MsgBox("Document: " & iDoc.Description & " (" & iDoc.Number.ToString & "-" & iDoc.Version.ToString & ")." & iDoc.Extension & vbCrLf & "Cannot be exported as the export path would be too long", , "Export Error")
 					End If
-				ElseIf chkMail.CheckState = 1 And chkAttachments.CheckState = 1 Then
+				ElseIf chkMail.CheckState = CheckState.Checked And chkAttachments.CheckState = CheckState.Checked Then
 					intdocs = intdocs + 1
 					strNewFile = GetExportFileName(intdocs, strNewPath, iDoc, iFldr)
 					If Len(strNewFile) < 256 Then
@@ -453,7 +452,7 @@ Friend Class frmExport
 						WriteReport("Document: " & iDoc.Description & " (" & iDoc.Number.ToString & "-" & iDoc.Version.ToString & ")." & iDoc.Extension & vbCrLf & "Cannot be exported as the export path would be too long - " & strNewFile)
 						MsgBox("Document: " & iDoc.Description & " (" & iDoc.Number.ToString & "-" & iDoc.Version.ToString & ")." & iDoc.Extension & vbCrLf & "Cannot be exported as the export path would be too long", , "Export Error")
 					End If
-				ElseIf chkMail.CheckState = 0 And chkAttachments.CheckState = 1 Then
+				ElseIf chkMail.CheckState = CheckState.Unchecked And chkAttachments.CheckState = CheckState.Checked Then
 					' Attachments only: the message is still fetched to disk so Outlook can open
 					' it, then deleted and taken off the count. Because the file is gone, the
 					' timestamp step below passes it by.
@@ -466,7 +465,7 @@ Friend Class frmExport
 					intdocs = intdocs - 1
 				End If
 			Else
-				If chkDocs.CheckState = 1 Then
+				If chkDocs.CheckState = CheckState.Checked Then
 					strNewFile = GetExportFileName(intdocs, strNewPath, iDoc, iFldr)
 					If Len(strNewFile) < 256 Then
 						iDoc.GetCopy(strNewFile, Com.Interwoven.WorkSite.iManage.imGetCopyOptions.imNativeFormat)
@@ -609,7 +608,7 @@ Friend Class frmExport
 	''' </summary>
 	Private Sub WriteReport(ByRef strString As String)
 		
-		If chkReport.CheckState = 1 Then
+		If chkReport.CheckState = CheckState.Checked Then
 			Globals.freport.WriteLine(Now.ToString & " " & strString)
 		End If
 		Globals.WriteLog(Globals.flog, Globals.bolLog, strString)

@@ -33,30 +33,28 @@ namespace Uninstall
 		{
 			try
 			{
-				object strdefaultInstallSettings = "";
-				
-				strdefaultInstallSettings =(My.MyProject.Computer.Registry.GetValue(strKey, strValueName, "")); 
+				object strCmds = My.MyProject.Computer.Registry.GetValue(strKey, strValueName, "");
 
 				// GetValue returns the "" default when the value is missing, and null when the key
 				// itself is missing, so a null result still takes this fallback.
-				if (Operators.ConditionalCompareObjectEqual(strdefaultInstallSettings, "", false)) {
+				if (Operators.ConditionalCompareObjectEqual(strCmds, "", false)) {
 					// The value was empty or missing under the version path, so retry under the
 					// generic client path; only the first "\8.0\" is replaced, case-insensitively,
 					// and the key written back is the one that was found.
 					strKey= Strings.Replace(strKey, @"\8.0\", @"\Client\",1,1,CompareMethod.Text);
-				    strdefaultInstallSettings =(My.MyProject.Computer.Registry.GetValue(strKey, strValueName, ""));
+				    strCmds = My.MyProject.Computer.Registry.GetValue(strKey, strValueName, "");
 				}
 
-				if (Operators.ConditionalCompareObjectNotEqual(strdefaultInstallSettings, "", false)) {
+				if (Operators.ConditionalCompareObjectNotEqual(strCmds, "", false)) {
 					// Only the first occurrence of the entry is removed, case-insensitively; each
 					// entry carries its leading comma so the separator goes with it. If the entry
 					// is absent, the same value is written back unchanged.
-					strdefaultInstallSettings = Strings.Replace(Conversions.ToString(strdefaultInstallSettings), strString, "", 1,1,CompareMethod.Text);
-					My.MyProject.Computer.Registry.SetValue(strKey, strValueName, strdefaultInstallSettings);
+					strCmds = Strings.Replace(Conversions.ToString(strCmds), strString, "", 1,1,CompareMethod.Text);
+					My.MyProject.Computer.Registry.SetValue(strKey, strValueName, strCmds);
 				}
 
 
-			} catch (Exception ex) {
+			} catch (Exception) {
 			}
 		}
 
@@ -75,7 +73,7 @@ namespace Uninstall
 			 		using (RegistryKey key = Registry.LocalMachine.OpenSubKey(strKey, true)) {
 			 			key.DeleteSubKey(strSubKey);
 			 		}
-			 } catch (Exception ex) {
+			 } catch (Exception) {
 			 }
 			
 		}	

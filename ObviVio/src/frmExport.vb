@@ -980,7 +980,7 @@ Friend Class frmExport
 		Dim iSubFolder As Com.Interwoven.WorkSite.iManage.IManFolder
 		Dim strWorkspaceName As String
 		Dim bolValid As Boolean
-		Dim strNewfile2 As String
+		Dim strFolderPath As String
 		Dim strFullPath As String
 		Dim bolExportFolder As Boolean
         
@@ -1008,7 +1008,7 @@ Friend Class frmExport
 			' variable or to a Name property.
 			strNewdir = CheckName(strNewdir)
 			strFullPath = strPath & "\" & strNewdir
-			strNewfile2 = strFullPath
+			strFolderPath = strFullPath
 			' A path over 240 characters is not created. Documents go to <export
 			' dir>\<workspace>\Extra instead, and the separator is added only when the export dir
 			' does not already end in one, as with a drive root such as C:\.
@@ -1093,13 +1093,13 @@ Friend Class frmExport
 						If Globals.bolProcessing = True Then
 							Select Case iSubFolder.ObjectType.ObjectType
 								Case Com.Interwoven.WorkSite.iManage.imObjectType.imTypeDocumentFolder, Com.Interwoven.WorkSite.iManage.imObjectType.imTypeTab
-									' Subfolders are built under strNewfile2, the unredirected
+									' Subfolders are built under strFolderPath, the unredirected
 									' path, so children of a redirected folder are longer still
 									' and land in the same Extra directory. Only document folders
 									' and tabs are descended into; other subfolder types are
 									' passed over without a report line.
 									Try
-										ExportFolders(iSubFolder, strNewfile2, Trim(iSubFolder.Name))
+										ExportFolders(iSubFolder, strFolderPath, Trim(iSubFolder.Name))
 									Catch ex As Exception
 										WriteReport("ERROR: " & ex.Message)
 										intFailed = intFailed + 1
@@ -1124,24 +1124,24 @@ Friend Class frmExport
 	''' which Windows does not keep on names. Example: "A/B: v2." becomes "A B  v2".
 	''' </summary>
 	Private Function CheckName(ByRef s As String) As String
-		Dim ntr As String
-		Dim nss As String
+		Dim strChar As String
+		Dim strName As String
 		Dim i As Short
-		nss = ""
+		strName = ""
 		For i = 1 To Len(s)
-			ntr = Mid(s, i, 1)
-			If ntr = "\" OrElse ntr = "/" OrElse ntr = "*" OrElse ntr = "?" OrElse ntr = "<" OrElse ntr = ">" OrElse ntr = """" OrElse ntr = ":" OrElse ntr = "|" OrElse ntr = vbTab Then
-				nss = nss & " "
+			strChar = Mid(s, i, 1)
+			If strChar = "\" OrElse strChar = "/" OrElse strChar = "*" OrElse strChar = "?" OrElse strChar = "<" OrElse strChar = ">" OrElse strChar = """" OrElse strChar = ":" OrElse strChar = "|" OrElse strChar = vbTab Then
+				strName = strName & " "
 			Else
-				nss = nss & Mid(s, i, 1)
+				strName = strName & Mid(s, i, 1)
 			End If
 		Next i
 		
-		nss = Trim(nss)
-		Do While Microsoft.VisualBasic.Right(nss, 1) = "."
-			nss = Mid(nss, 1, Len(nss) - 1)
+		strName = Trim(strName)
+		Do While Microsoft.VisualBasic.Right(strName, 1) = "."
+			strName = Mid(strName, 1, Len(strName) - 1)
 		Loop 
-		CheckName = nss
+		CheckName = strName
 	End Function
 	
 	Private Sub chkMetadata_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkMetadata.CheckStateChanged
